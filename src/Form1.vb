@@ -99,7 +99,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub UltraGrid2_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles ugExample.InitializeRow
+    Private Sub ugExample_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles ugExample.InitializeRow
 
         ' The unbound column starts empty. Total is copied only once, so a later row
         ' initialization does not overwrite an edited value.
